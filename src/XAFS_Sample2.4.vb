@@ -620,6 +620,12 @@ Partial Friend Class XAFS_Sample2
         lblI1Abs.Text = ""
         lblDMutFilm.Text = ""
         lblTotMutFilm.Text = ""
+        txtFilmthickness.Text = ""
+        txtSubstrateThickness.Text = ""
+        lblSubstrateMut.Text = ""
+        lblHldFS_DmutFilm.Text = ""
+        lblHldFS_TotMutFilm.Text = ""
+        lblHldFS_FilmThickness.Text = ""
         lblHoldFilmStatus.Visible = False
         lblHldFS_DmutFilm.Visible = False
         lblHldFS_TotMutFilm.Visible = False

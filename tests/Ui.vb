@@ -1,0 +1,77 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Drives XAFS_Sample2 as a user does. While an action runs, a timer on the test thread answers
+''' each message box with OK (its text is kept in Messages), gives FileName to an open file
+''' dialog, and closes the About box.
+''' </summary>
+Friend Module Ui
+
+    Public Messages As New List(Of String)
+    Public FileName As String
+    Public AboutText As String
+
+    Function Open() As XAFS_Sample2
+        Dim f As New XAFS_Sample2()
+        Messages.Clear()
+        Answering(Sub() f.Show())
+        Return f
+    End Function
+
+    ''' <summary>Runs act and returns the texts of the message boxes it showed.</summary>
+    Function Answering(act As Action) As List(Of String)
+        Dim t As New Timer With {.Interval = 30}
+        Messages.Clear()
+        AddHandler t.Tick, AddressOf Answer
+        t.Start()
+        Try
+            act()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+        Return Messages
+    End Function
+
+    Private Function Field(o As Object, type As Type, name As String) As Object
+        Return type.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(o)
+    End Function
+
+    Private Sub Answer(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If f.GetType().Name = "MessageBoxForm" Then
+                Messages.Add(CStr(Field(f, f.GetType(), "msgbox_text")))
+                f.DialogResult = DialogResult.OK
+            ElseIf TypeOf f Is AboutBox1 Then
+                AboutText = f.Controls(0).Text
+                CType(f, AboutBox1).OKButton.PerformClick()
+            ElseIf TypeOf f Is XAFS_Sample2 Then
+                Dim main = CType(f, XAFS_Sample2)
+                For Each d As FileDialog In {main.CommonDialog1save, main.CommonDialog2Open}
+                    Dim form = CType(Field(d, GetType(CommonDialog), "form"), Form)
+                    If form IsNot Nothing AndAlso form.Visible Then
+                        CType(Field(d, GetType(FileDialog), "fileNameComboBox"), ComboBox).Text = FileName
+                        CType(Field(d, GetType(FileDialog), "openSaveButton"), Button).PerformClick()
+                    End If
+                Next
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Types text into a box, as a user does, and answers what it shows.</summary>
+    Function Type(box As TextBox, text As String) As List(Of String)
+        Return Answering(Sub() box.Text = text)
+    End Function
+
+    Function Click(button As Button) As List(Of String)
+        Return Answering(Sub() button.PerformClick())
+    End Function
+
+    ''' <summary>The program started by the Quit test: it opens the form and chooses File > Quit.</summary>
+    Sub Main()
+        Dim f = Open()
+        f.QuitToolStripMenuItem.PerformClick()
+        Environment.Exit(3)
+    End Sub
+
+End Module
