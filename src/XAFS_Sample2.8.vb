@@ -193,7 +193,7 @@ Partial Friend Class XAFS_Sample2
 
     ''' <summary>
     ''' I_aw_t is 10 for an atomic and -10 for a weight content of the target. The matrix contents
-    ''' are worked out again for the new target content.
+    ''' are worked out again, and then the target content is read in its new meaning.
     ''' </summary>
     Private Sub optTgtAtomCnt_Mass_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optTgtAtomCnt.CheckedChanged, optTgtMassCnt.CheckedChanged
         If CType(sender, RadioButton).Checked = False Then Exit Sub
@@ -212,6 +212,7 @@ Partial Friend Class XAFS_Sample2
         End If
         Call Rcln()
         Call rescan_content()
+        Call txtContent0_TextChanged(txtContent0, New System.EventArgs())
     End Sub
 
     ''' <summary>
