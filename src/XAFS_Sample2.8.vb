@@ -29,16 +29,25 @@ Partial Friend Class XAFS_Sample2
                 ' myu_d_myu leaves the energy at 0 for an element it has no edge for.
                 XrayAbsCalc.myu_d_myu(i, kl, en, mu_max, mp_max, d_mu, dp_mu)
                 If en > 0 Then
-                    txtMan0_mu.Text = Str(mu_max)
+                    ' The mantissa of mu is emptied first and filled last, so that newline0 checks
+                    ' mu against delta mu only when all four boxes hold the new edge.
+                    txtMan0_mu.Text = ""
                     txtExp0_mu.Text = Str(mp_max)
                     txtMant0_Dmu.Text = Str(d_mu)
                     txtExp0_Dmu.Text = Str(dp_mu)
+                    txtMan0_mu.Text = Str(mu_max)
                     lblPhotonEnergy.Text = Str(en)
                     ' 12398.52 / eV is the wavelength in angstrom that Victreen takes.
                     rmd = 12398.52 / (en * 1000)
                     lblWavelength.Text = Str(Int(rmd * 10000 + 0.5) / 10000)
                     Call rt_limit(en, rtpd, rtdu)
                     Call ICgas(en)
+                    ' The matrix rows are worked out again at the new wavelength, up to the first
+                    ' empty element box.
+                    For Each txtElement As TextBox In {txtElement1, txtElement2, txtElement3, txtElement4, txtElement5, txtElement6, txtElement7, txtElement8, txtElement9}
+                        If txtElement.Text = "" Then Exit For
+                        Call txtElement_1_9_TextChanged(txtElement, New System.EventArgs())
+                    Next
                 End If
             End If
         Else

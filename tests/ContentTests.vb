@@ -3,8 +3,8 @@ Public Class ContentTests
     <Fact>
     Sub WeightContentsAreTurnedIntoAtomicOnes()
         Dim f = Open()
-        f.optTgtMassCnt.Checked = True
-        f.optMrxMassCnt.Checked = True
+        Choose(f.optTgtMassCnt)
+        Choose(f.optMrxMassCnt)
         Assert.Equal({-10, -10}, {I_aw_t, I_aw_m})
         Assert.Equal({"weight content", "weight content"}, {f.lblAtmOrWgtCntTgt.Text, f.lblAtmOrWgtCntMrx.Text})
         Assert.True(f.lblAtmCntTgt.Visible And f.lblAtmCntMrx.Visible)
@@ -21,7 +21,7 @@ Public Class ContentTests
     <Fact>
     Sub TargetMassFractionGivesItsAtomicContentAndRefusesOneOrMore()
         Dim f = Open()
-        f.optTgtMassCnt.Checked = True
+        Choose(f.optTgtMassCnt)
         Type(f.txtElement0, "Fe")
         Type(f.txtContent0, "0.7")
         Type(f.txtElement1, "O")
@@ -34,7 +34,7 @@ Public Class ContentTests
 
         ' back to atomic contents: the target content is read as an atomic one
         Type(f.txtContent0, "0.5")
-        f.optTgtAtomCnt.Checked = True
+        Choose(f.optTgtAtomCnt)
         Assert.Equal({10, 0.5}, {I_aw_t, xa(0)})
         Assert.False(f.lblAtmCntTgt.Visible)
         f.Close()
@@ -47,7 +47,7 @@ Public Class ContentTests
         Type(f.txtContent0, "1")
         Type(f.txtElement1, "O")
         Type(f.txtContent1, "3")
-        f.optMrxMassCnt.Checked = True
+        Choose(f.optMrxMassCnt)
         Assert.Equal("", f.txtContent1.Text)
         Assert.Equal(0.0, xa(1))
         Assert.Equal("O", f.txtElement1.Text)
@@ -80,7 +80,7 @@ Public Class ContentTests
         Type(f.txtElement0, "Cu")
         Type(f.txtElement1, "Si")
         Type(f.txtContent1, "1")
-        f.optSubstrate.Checked = True
+        Choose(f.optSubstrate)
         Type(f.txtPelletDiameter, "2.33")
         Type(f.txtSubstrateThickness, "0.5")
         Click(f.cmdCalculation)

@@ -12,14 +12,14 @@ Public Class SampleFormTests
     <Fact>
     Sub FormChoiceSetsLabelsAndBoxes()
         Dim f = Open()
-        f.optFoil.Checked = True
+        Choose(f.optFoil)
         Assert.Equal(-10, pfc)
         Assert.Equal({"density", "g/cm3", "recommended thickness", "mm"}, {f.lblDiameterOfPellet.Text, f.lbl_mm_or_gcm3.Text, f.lblRecommendedWeightTitle.Text, f.lblMmOrMg.Text})
         Assert.True(f.txtFilmthickness.Visible)
         Assert.False(f.txtBNthickness.Visible)
         Assert.Equal("", f.txtFilmthickness.Text)
 
-        f.optSubstrate.Checked = True
+        Choose(f.optSubstrate)
         Assert.Equal(-100, pfc)
         Assert.Equal("Substrate", f.lblMatrixOrSubstrate.Text)
         Assert.True(f.txtSubstrateThickness.Visible)
@@ -27,7 +27,7 @@ Public Class SampleFormTests
         Assert.Equal(1.0, xa(0))
         Assert.False(f.cmdCalculation.Bounds.IntersectsWith(f.txtSubstrateThickness.Bounds))
 
-        f.optPellet.Checked = True
+        Choose(f.optPellet)
         Assert.Equal(10, pfc)
         Assert.Equal({"diameter of pellet", "mm", "recommended weight", "mg"}, {f.lblDiameterOfPellet.Text, f.lbl_mm_or_gcm3.Text, f.lblRecommendedWeightTitle.Text, f.lblMmOrMg.Text})
         Assert.True(f.txtBNthickness.Visible)
@@ -38,7 +38,7 @@ Public Class SampleFormTests
     <Fact>
     Sub FilmThicknessScalesTheFoilAndIsHeldForTheSubstrate()
         Dim f = CuOxide()
-        f.optFoil.Checked = True
+        Choose(f.optFoil)
         Type(f.txtPelletDiameter, "8.9")
         Click(f.cmdCalculation)
         Assert.Equal(".0056", f.lblRecommendedWeight.Text.Trim())
@@ -46,8 +46,8 @@ Public Class SampleFormTests
         Type(f.txtFilmthickness, "0.0112")
         Assert.Equal({"2", "2.302"}, {f.lblDMutFilm.Text.Trim(), f.lblTotMutFilm.Text.Trim()})
 
-        f.chkHoldFilmStatus.Checked = True
-        f.optSubstrate.Checked = True
+        Choose(f.chkHoldFilmStatus)
+        Choose(f.optSubstrate)
         Assert.Equal({"2", "2.302", "0.0112"}, {f.lblHldFS_DmutFilm.Text.Trim(), f.lblHldFS_TotMutFilm.Text.Trim(), f.lblHldFS_FilmThickness.Text})
         f.Close()
     End Sub

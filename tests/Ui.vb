@@ -67,6 +67,10 @@ Friend Module Ui
         Return Answering(Sub() button.PerformClick())
     End Function
 
+    Function Choose(choice As ButtonBase) As List(Of String)
+        Return Answering(Sub() If TypeOf choice Is CheckBox Then CType(choice, CheckBox).Checked = True Else CType(choice, RadioButton).Checked = True)
+    End Function
+
     ''' <summary>The program started by the Quit test: it opens the form and chooses File > Quit.</summary>
     Sub Main()
         Dim f = Open()
