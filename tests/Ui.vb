@@ -24,6 +24,7 @@ Friend Module Ui
         Messages.Clear()
         AddHandler t.Tick, AddressOf Answer
         t.Start()
+        Application.DoEvents()
         Try
             act()
         Finally
@@ -68,7 +69,7 @@ Friend Module Ui
     End Function
 
     Function Choose(choice As ButtonBase) As List(Of String)
-        Return Answering(Sub() If TypeOf choice Is CheckBox Then CType(choice, CheckBox).Checked = True Else CType(choice, RadioButton).Checked = True)
+        Return Answering(Sub() If TypeOf choice Is CheckBox Then CType(choice, CheckBox).CheckState = CheckState.Checked Else CType(choice, RadioButton).Checked = True)
     End Function
 
     ''' <summary>The program started by the Quit test: it opens the form and chooses File > Quit.</summary>
