@@ -769,37 +769,8 @@ Partial Friend Class XAFS_Sample2
             kl = -10
         End If
 
+        ' The target handler works the matrix rows out again at the new edge.
         Call txtElement0_TextChanged(txtElement0, New EventArgs())
-        ' Matrix rows are recalculated in order, and the chain stops at the first empty element
-        ' box, so a row after a gap keeps its old values.
-        If txtElement1.Text <> "" Then
-            Call txtElement_1_9_TextChanged(txtElement1, New EventArgs())
-            If txtElement2.Text <> "" Then
-                Call txtElement_1_9_TextChanged(txtElement2, New EventArgs())
-                If txtElement3.Text <> "" Then
-                    Call txtElement_1_9_TextChanged(txtElement3, New EventArgs())
-                    If txtElement4.Text <> "" Then
-                        Call txtElement_1_9_TextChanged(txtElement4, New EventArgs())
-                        If txtElement5.Text <> "" Then
-                            Call txtElement_1_9_TextChanged(txtElement5, New EventArgs())
-                            If txtElement6.Text <> "" Then
-                                Call txtElement_1_9_TextChanged(txtElement6, New EventArgs())
-                                If txtElement7.Text <> "" Then
-                                    Call txtElement_1_9_TextChanged(txtElement7, New EventArgs())
-                                    If txtElement8.Text <> "" Then
-                                        Call txtElement_1_9_TextChanged(txtElement8, New EventArgs())
-                                        If txtElement9.Text <> "" Then
-                                            Call txtElement_1_9_TextChanged(txtElement9, New EventArgs())
-
-                                        End If
-                                    End If
-                                End If
-                            End If
-                        End If
-                    End If
-                End If
-            End If
-        End If
 
     End Sub
 

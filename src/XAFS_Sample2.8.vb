@@ -42,8 +42,8 @@ Partial Friend Class XAFS_Sample2
                     lblWavelength.Text = Str(Int(rmd * 10000 + 0.5) / 10000)
                     Call rt_limit(en, rtpd, rtdu)
                     Call ICgas(en)
-                    ' The matrix rows are worked out again at the new wavelength, up to the first
-                    ' empty element box.
+                    ' Matrix rows are recalculated at the new wavelength in order, and the loop stops
+                    ' at the first empty element box, so a row after a gap keeps its old values.
                     For Each txtElement As TextBox In {txtElement1, txtElement2, txtElement3, txtElement4, txtElement5, txtElement6, txtElement7, txtElement8, txtElement9}
                         If txtElement.Text = "" Then Exit For
                         Call txtElement_1_9_TextChanged(txtElement, New System.EventArgs())

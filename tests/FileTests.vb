@@ -6,6 +6,7 @@ Public Class FileTests
         Assert.True(IO.File.Exists(FileName))
         Click(f.cmdAllClear)
         said.AddRange(Answering(Sub() f.LoadToolStripMenuItem.PerformClick()))
+        IO.File.Delete(FileName)
         Return said
     End Function
 
