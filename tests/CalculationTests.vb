@@ -3,10 +3,7 @@ Public Class CalculationTests
     Private Function IronOxide(oxygen As String, Optional bn As String = "1.0") As XAFS_Sample2
         Dim f = Open()
         Type(f.txtBNthickness, bn)
-        Type(f.txtElement0, "Fe")
-        Type(f.txtContent0, "2")
-        Type(f.txtElement1, "O")
-        Type(f.txtContent1, oxygen)
+        Sample(f, "Fe", "2", "O", oxygen)
         Return f
     End Function
 

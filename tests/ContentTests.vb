@@ -8,10 +8,7 @@ Public Class ContentTests
         Assert.Equal({-10, -10}, {I_aw_t, I_aw_m})
         Assert.Equal({"weight content", "weight content"}, {f.lblAtmOrWgtCntTgt.Text, f.lblAtmOrWgtCntMrx.Text})
         Assert.True(f.lblAtmCntTgt.Visible And f.lblAtmCntMrx.Visible)
-        Type(f.txtElement0, "Fe")
-        Type(f.txtContent0, "55.85")
-        Type(f.txtElement1, "O")
-        Type(f.txtContent1, "24")
+        Sample(f, "Fe", "55.85", "O", "24")
         ' scaled so that the scarcest matrix element comes out as 1
         Assert.Equal({" .666", " 1"}, {f.lblAtomicCont0.Text, f.lblAtomicCont1.Text})
         Assert.Equal(0.6667, xa(0), 4)
@@ -22,10 +19,7 @@ Public Class ContentTests
     Sub TargetMassFractionGivesItsAtomicContentAndRefusesOneOrMore()
         Dim f = Open()
         Choose(f.optTgtMassCnt)
-        Type(f.txtElement0, "Fe")
-        Type(f.txtContent0, "0.7")
-        Type(f.txtElement1, "O")
-        Type(f.txtContent1, "1")
+        Sample(f, "Fe", "0.7", "O", "1")
         Assert.Equal(" .6685", f.lblAtomicCont0.Text)
 
         Dim said = Type(f.txtContent0, "0.995")
@@ -42,11 +36,7 @@ Public Class ContentTests
 
     <Fact>
     Sub MatrixKindChangeEmptiesMatrixContentsAndMixedKindsRefuseSwap()
-        Dim f = Open()
-        Type(f.txtElement0, "Fe")
-        Type(f.txtContent0, "1")
-        Type(f.txtElement1, "O")
-        Type(f.txtContent1, "3")
+        Dim f = Sample(Open(), "Fe", "1", "O", "3")
         Choose(f.optMrxMassCnt)
         Assert.Equal("", f.txtContent1.Text)
         Assert.Equal(0.0, xa(1))
@@ -60,11 +50,7 @@ Public Class ContentTests
 
     <Fact>
     Sub BNThicknessGivesWeightAndAbsorptionAndClearsResults()
-        Dim f = Open()
-        Type(f.txtElement0, "Cu")
-        Type(f.txtContent0, "1")
-        Type(f.txtElement1, "O")
-        Type(f.txtContent1, "1")
+        Dim f = Sample(Open(), "Cu", "1", "O", "1")
         Click(f.cmdCalculation)
         Assert.Equal("1.923", f.lblTotalMut.Text.Trim())
         Type(f.txtBNthickness, "0.5")
@@ -77,10 +63,9 @@ Public Class ContentTests
     <Fact>
     Sub SubstrateThicknessClearsItsMutAndTurnsRedBelowTheLimit()
         Dim f = Open()
-        Type(f.txtElement0, "Cu")
-        Type(f.txtElement1, "Si")
-        Type(f.txtContent1, "1")
         Choose(f.optSubstrate)
+        Sample(f, "Cu", "", "Si", "1")
+        Assert.True(f.txtElement1.Visible)
         Type(f.txtPelletDiameter, "2.33")
         Type(f.txtSubstrateThickness, "0.5")
         Click(f.cmdCalculation)

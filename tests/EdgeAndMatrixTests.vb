@@ -2,10 +2,7 @@ Public Class EdgeAndMatrixTests
 
     <Fact>
     Sub EdgeL3AndKAreWorkedOutAgainAndL3IsRefusedBelowZ50()
-        Dim f = Open()
-        Type(f.txtElement0, "Pt")
-        Type(f.txtContent0, "1")
-        Type(f.txtElement1, "O")
+        Dim f = Sample(Open(), "Pt", "1", "O", "")
         Dim kEdgeMatrixMu = f.txtMant1.Text
         Assert.Equal("78.3768", f.lblPhotonEnergy.Text.Trim())
         Choose(f.optEdgeL3)

@@ -1,14 +1,5 @@
 Public Class SampleFormTests
 
-    Private Function CuOxide() As XAFS_Sample2
-        Dim f = Open()
-        Type(f.txtElement0, "Cu")
-        Type(f.txtContent0, "1")
-        Type(f.txtElement1, "O")
-        Type(f.txtContent1, "1")
-        Return f
-    End Function
-
     <Fact>
     Sub FormChoiceSetsLabelsAndBoxes()
         Dim f = Open()
@@ -37,7 +28,7 @@ Public Class SampleFormTests
 
     <Fact>
     Sub FilmThicknessScalesTheFoilAndIsHeldForTheSubstrate()
-        Dim f = CuOxide()
+        Dim f = Sample(Open(), "Cu", "1", "O", "1")
         Choose(f.optFoil)
         Type(f.txtPelletDiameter, "8.9")
         Click(f.cmdCalculation)

@@ -1,19 +1,8 @@
 Public Class SwapAndClearTests
 
-    Private Function ThreeRows() As XAFS_Sample2
-        Dim f = Open()
-        Type(f.txtElement0, "Fe")
-        Type(f.txtContent0, "1")
-        Type(f.txtElement1, "O")
-        Type(f.txtContent1, "3")
-        Type(f.txtElement2, "Pt")
-        Type(f.txtContent2, "0.5")
-        Return f
-    End Function
-
     <Fact>
     Sub SwapExchangesTheTickedRowWithTheTargetAndRefusesALightOne()
-        Dim f = ThreeRows()
+        Dim f = Sample(Open(), "Fe", "1", "O", "3", "Pt", "0.5")
         Click(f.cmdChangeTarget)
         Assert.True(f.chkSwapElmt1.Visible And f.chkSwapElmt2.Visible)
         Assert.False(f.chkSwapElmt3.Visible)
@@ -47,7 +36,7 @@ Public Class SwapAndClearTests
 
     <Fact>
     Sub ClearsEmptyWhatTheirCodeSays()
-        Dim f = ThreeRows()
+        Dim f = Sample(Open(), "Fe", "1", "O", "3", "Pt", "0.5")
         Click(f.cmdCalculation)
         Click(f.cmdClearTarget)
         Assert.Equal({"", "", "", ""}, {f.txtElement0.Text, f.txtContent0.Text, f.lblRecommendedWeight.Text, f.txtMant1.Text})

@@ -64,6 +64,17 @@ Friend Module Ui
         Return Answering(Sub() box.Text = text)
     End Function
 
+    ''' <summary>Types the rows given as element, content, ... from the target on; "" leaves a content alone.</summary>
+    Function Sample(f As XAFS_Sample2, ParamArray rows() As String) As XAFS_Sample2
+        Dim elements = {f.txtElement0, f.txtElement1, f.txtElement2}
+        Dim contents = {f.txtContent0, f.txtContent1, f.txtContent2}
+        For i = 0 To rows.Length \ 2 - 1
+            Type(elements(i), rows(2 * i))
+            If rows(2 * i + 1) <> "" Then Type(contents(i), rows(2 * i + 1))
+        Next
+        Return f
+    End Function
+
     Function Click(button As Button) As List(Of String)
         Return Answering(Sub() button.PerformClick())
     End Function
