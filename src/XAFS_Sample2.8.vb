@@ -219,7 +219,6 @@ Partial Friend Class XAFS_Sample2
         If (initializing = True) Then
             Exit Sub
         End If
-        Call Rcln()
         Call rescan_content()
         Call txtContent0_TextChanged(txtContent0, New System.EventArgs())
     End Sub

@@ -41,7 +41,7 @@ Public Class StartTests
         Process.Start("chmod", "+x " & viewer).WaitForExit()
         Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", viewer)
         IO.Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
-        f.HelpToolStripMenuItem1.PerformClick()
+        Assert.Empty(Answering(Sub() f.HelpToolStripMenuItem1.PerformClick()))
         Dim shown = IO.Path.Combine(dir, "shown.html")
         For i = 1 To 100
             If IO.File.Exists(shown) Then Exit For
