@@ -44,7 +44,7 @@ Friend Module Ui
                 Messages.Add(CStr(Field(f, f.GetType(), "msgbox_text")))
                 f.DialogResult = DialogResult.OK
             ElseIf TypeOf f Is AboutBox1 Then
-                AboutText = f.Controls(0).Text
+                AboutText = CType(f, AboutBox1).lblProductName.Text
                 CType(f, AboutBox1).OKButton.PerformClick()
             ElseIf TypeOf f Is XAFS_Sample2 Then
                 Dim main = CType(f, XAFS_Sample2)
