@@ -153,6 +153,8 @@ Partial Friend Class XAFS_Sample2
         txtBNthickness.ForeColor = Color.Black
         txtBNthickness.Text = "1.0" '2015/08/20
         chkIncludeBNabsForEstimation.CheckState = CheckState.Checked
+        ' The BN thickness and a substrate's target content follow the sample form.
+        Call SampleForm()
 
 
     End Sub
@@ -172,6 +174,7 @@ Partial Friend Class XAFS_Sample2
         chkIncludeBNabsForEstimation.CheckState = CheckState.Checked
 
         pfc = 10
+        optPellet.Checked = True
         nc = 0
 
         I_aw_t = 10
@@ -251,6 +254,7 @@ Partial Friend Class XAFS_Sample2
         txtExp7.Text = ""
         txtExp8.Text = ""
         txtExp9.Text = ""
+        Call SampleForm()
 
     End Sub
 

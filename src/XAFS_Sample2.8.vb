@@ -123,7 +123,8 @@ Partial Friend Class XAFS_Sample2
             cmdCalculation.Top = 273
         End If
 
-        ' the BN holder of a pellet
+        ' the BN holder of a pellet; a foil or a substrate has none, so its BN thickness is 0
+        If pellet Then txtBNthickness.Text = "1.0" Else txtBNthickness.Text = "0"
         chkIncludeBNabsForEstimation.Visible = pellet
         lblTotalMutTitle.Visible = pellet
         lblTotalMut.Visible = pellet

@@ -31,6 +31,20 @@ Public Class CalculationTests
     End Sub
 
     <Fact>
+    Sub FoilCarriesNoBN()
+        ' At the Ti edge the pellet's 1.0 mm of BN alone would pass the mu t limit.
+        Dim f = Open()
+        Choose(f.optFoil)
+        Sample(f, "Ti", "1", "O", "30")
+        Type(f.txtPelletDiameter, "4.5")
+        Click(f.cmdCalculation)
+        Assert.Equal({".0388", "good for EXAFS"}, {f.lblRecommendedWeight.Text.Trim(), f.lblStatus.Text})
+        Click(f.cmdClearMatrix)
+        Assert.Equal("0", f.txtBNthickness.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
     Sub CalculationRefusesMissingOrLightTargetAndSmallPellet()
         Dim f = Open()
         Assert.Equal({"insufficient parameter !"}, Click(f.cmdCalculation))

@@ -58,4 +58,24 @@ Public Class SwapAndClearTests
         f.Close()
     End Sub
 
+    <Fact>
+    Sub ClearsKeepTheSampleForm()
+        Dim f = Open()
+        Choose(f.optSubstrate)
+        Sample(f, "Cu", "", "Si", "1")
+        Click(f.cmdClearTarget)
+        Assert.Equal("1", f.txtContent0.Text)
+        Type(f.txtElement0, "Zn")
+        Type(f.txtPelletDiameter, "2.33")
+        Type(f.txtSubstrateThickness, "0.5")
+        Assert.Empty(Click(f.cmdCalculation))
+        Assert.NotEqual("", f.lblSubstrateMut.Text)
+
+        Click(f.cmdAllClear)
+        Assert.True(f.optPellet.Checked)
+        Assert.Equal({"diameter of pellet", "1.0"}, {f.lblDiameterOfPellet.Text, f.txtBNthickness.Text})
+        Assert.True(f.txtContent0.Visible)
+        f.Close()
+    End Sub
+
 End Class
