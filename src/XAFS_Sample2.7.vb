@@ -140,10 +140,10 @@ Partial Friend Class XAFS_Sample2
 
 
     ''' <summary>
-    ''' End stops the process at once, without raising FormClosing or FormClosed on any open form.
+    ''' Application.Exit closes the open forms and returns from Application.Run in Sub Main, so the program ends normally.
     ''' </summary>
     Private Sub QuitToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles QuitToolStripMenuItem.Click
-        End
+        Application.Exit()
     End Sub
 
 

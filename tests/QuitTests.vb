@@ -2,7 +2,7 @@ Public Class QuitTests
 
     <Fact>
     Sub QuitEndsTheProgram()
-        ' Ui.Main opens the form and chooses File > Quit; it exits with 3 if the program goes on.
+        ' Ui.Main starts the program through its Sub Main and chooses File > Quit.
         ' Under Xvfb a new process now and then finds no display: it is started again.
         Dim p As Process = Nothing, errors As String = ""
         For attempt = 1 To 3

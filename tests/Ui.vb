@@ -83,11 +83,23 @@ Friend Module Ui
         Return Answering(Sub() If TypeOf choice Is CheckBox Then CType(choice, CheckBox).CheckState = CheckState.Checked Else CType(choice, RadioButton).Checked = True)
     End Function
 
-    ''' <summary>The program started by the Quit test: it opens the form and chooses File > Quit.</summary>
+    ''' <summary>
+    ''' The program started by the Quit test: it starts as the program does, through Sub Main, and a
+    ''' timer answers the start-up notice, then chooses File > Quit. Its status is the program's.
+    ''' </summary>
     Sub Main()
-        Dim f = Open()
-        f.QuitToolStripMenuItem.PerformClick()
-        Environment.Exit(3)
+        Dim t As New Timer With {.Interval = 30}
+        AddHandler t.Tick, AddressOf Answer
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.OfType(Of XAFS_Sample2)().FirstOrDefault()
+                               If f IsNot Nothing AndAlso f.Visible AndAlso Messages.Count > 0 AndAlso Application.OpenForms.Count = 1 Then
+                                   t.Stop()
+                                   ' As a click, Quit comes from the message loop, not from within the timer's tick.
+                                   f.BeginInvoke(New MethodInvoker(AddressOf f.QuitToolStripMenuItem.PerformClick))
+                               End If
+                           End Sub
+        t.Start()
+        Module1.Main()
     End Sub
 
 End Module
