@@ -47,9 +47,10 @@ Partial Friend Class XAFS_Sample2
         Dim CheckBox1 As New CheckBox
         Dim rChkBox As Control
         CheckBox1 = sender
-        ' Unchecking the others keeps at most one swap box checked.
+        ' Checking a box unchecks the others, so at most one swap box stays checked. Unchecking
+        ' a box, which also runs this handler, leaves the others as they are.
         For Each rChkBox In Me.Panel1.Controls
-            If rChkBox IsNot sender Then
+            If rChkBox IsNot sender And CheckBox1.Checked Then
                 ' Every control in Panel1 is cast to CheckBox, so the panel must hold only check
                 ' boxes; any other control there would throw an invalid cast.
                 CType(rChkBox, CheckBox).Checked = False

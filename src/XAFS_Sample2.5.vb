@@ -265,9 +265,8 @@ Partial Friend Class XAFS_Sample2
         If (initializing = True) Then
             Exit Sub
         End If
-        ' This box turns red outside -25 to -17. newline and newline0 accept exponents down to
-        ' -30.
-        If mp(i) > -17 Or mp(i) < -25 Then
+        ' This box turns red outside -30 to -17, the range that newline and newline0 accept.
+        If mp(i) > -17 Or mp(i) < -30 Then
             txtExp0_mu.ForeColor = Color.Red  'Set font color
         Else
             txtExp0_mu.ForeColor = Color.Black  'Set font color
@@ -540,10 +539,10 @@ Partial Friend Class XAFS_Sample2
             MsgBox("mu must be positive", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation)
         ElseIf mp(nc) > -17 Or mp(nc) < -30 Then
             MsgBox("-30< mp < -17 ", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation)
-            txtMan.ForeColor = Color.Red  'Set font color
+            txtExp.ForeColor = Color.Red  'Set font color
         Else
             txtMan.ForeColor = Color.Black  'Set font color
-            If xa(1) < 0.0 Then
+            If xa(nc) < 0.0 Then
                 MsgBox("content must be positive ", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation)
             Else
                 txtElement.Visible = True

@@ -350,7 +350,7 @@ Partial Class XAFS_Sample2
     Private Sub LoadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadToolStripMenuItem.Click
         Dim nc_1, I_aw_m_1, I_aw_t_1, kl_1, pfc_1 As Integer
         Dim rec1, rec2, rec3, filename, unknownContent As String
-        CommonDialog2Open.ShowDialog() ' open a data file to input
+        If CommonDialog2Open.ShowDialog() <> DialogResult.OK Then Exit Sub ' open a data file to input
         filename = CommonDialog2Open.FileName ' name the data file
         ' An empty name returns before anything on the form is cleared or read.
         If filename = "" Then
@@ -363,6 +363,7 @@ Partial Class XAFS_Sample2
         cmdAllClear_Click(cmdAllClear, New System.EventArgs) ' clear the screen
 
         FileOpen(2, filename, OpenMode.Input)
+        Try
         Input(2, I_aw_t_1)
         Input(2, kl_1)
         Input(2, I_aw_m_1)
@@ -521,11 +522,16 @@ Partial Class XAFS_Sample2
         ' value that remains.
         nc = nc_1
 
-        ' File number 2 stays open from FileOpen until this close.
+        Catch ex As Exception
+            ' A short or malformed file stops the reading. The form keeps what was read so far.
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation)
+        Finally
+        ' File number 2 stays open from FileOpen until this close, which also follows a failed read.
         FileClose(2)
         txtElement0.Enabled = True
 
         Imsg_sw = 10
+        End Try
     End Sub
 
 End Class

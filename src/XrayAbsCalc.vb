@@ -627,17 +627,18 @@ Module XrayAbsCalc
                     intdp_myu = -19
                 End If
             Case 54 'Xe Azt = 54 Atom Weight = 131.3
+                ' Xe lies between I and Cs: the mean of their values.
                 If intkl > 0 Then
                     Energy = 34.5916
-                    myu_max = 7.45
+                    myu_max = 7.13
                     intmp_max = -21
-                    d_myu = 6.22
+                    d_myu = 5.935
                     intdp_myu = -21
                 Else
                     Energy = 4.7819
-                    myu_max = 1.68
+                    myu_max = 1.6
                     intmp_max = -19
-                    d_myu = 1.17
+                    d_myu = 1.105
                     intdp_myu = -19
                 End If
             Case 55 'Cs Azt = 55 Atom Weight = 132.9
@@ -921,17 +922,18 @@ Module XrayAbsCalc
                     intdp_myu = -20
                 End If
             Case 75 'Re Azt = 75 Atom Weight = 186.2
+                ' Re lies between W and Os: the mean of their values.
                 If intkl > 0 Then
                     Energy = 71.6544
-                    myu_max = 3.8
+                    myu_max = 3.195
                     intmp_max = -21
-                    d_myu = 3.05
+                    d_myu = 2.53
                     intdp_myu = -21
                 Else
                     Energy = 10.5306
-                    myu_max = 8.25
+                    myu_max = 6.88
                     intmp_max = -20
-                    d_myu = 5.32
+                    d_myu = 4.34
                     intdp_myu = -20
                 End If
             Case 76 'Os Azt = 76 Atom Weight = 190.2
@@ -1453,7 +1455,7 @@ Module XrayAbsCalc
                 End Select
             Case 54
                 Select Case rmd
-                    Case Is < 0.37381
+                    Case Is < 0.35843
                         Ap_atomic = 2.3185 * 10 ^ -19
                         Bp_atomic = 0 - 2.20335 * 10 ^ -19
                     Case Is < 2.2737

@@ -25,6 +25,29 @@ Public Class FileTests
     End Sub
 
     <Fact>
+    Sub CancelledLoadKeepsTheFormAndAShortFileIsReported()
+        Dim f = Sample(Open(), "Fe", "1", "O", "1")
+        Dim whole = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName() & ".txt")
+        FileName = whole
+        Answering(Sub() f.SaveToolStripMenuItem.PerformClick())
+        Answering(Sub() f.LoadToolStripMenuItem.PerformClick())
+        Type(f.txtContent1, "2")
+        FileName = Nothing
+        Assert.Empty(Answering(Sub() f.LoadToolStripMenuItem.PerformClick()))
+        Assert.Equal("2", f.txtContent1.Text)
+
+        FileName = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName() & ".txt")
+        IO.File.WriteAllLines(FileName, IO.File.ReadAllLines(whole).Take(2))
+        Assert.Equal({"Input past end of file."}, Answering(Sub() f.LoadToolStripMenuItem.PerformClick()))
+        IO.File.Delete(FileName)
+        FileName = whole
+        Assert.Empty(Answering(Sub() f.LoadToolStripMenuItem.PerformClick()))
+        Assert.Equal({"Fe", "O", "1"}, {f.txtElement0.Text, f.txtElement1.Text, f.txtContent1.Text})
+        IO.File.Delete(whole)
+        f.Close()
+    End Sub
+
+    <Fact>
     Sub SubstrateFileIsLoadedBackAndSaveWantsATarget()
         Dim f = Open()
         Assert.Equal({"insufficient parameter !"}, Answering(Sub() f.SaveToolStripMenuItem.PerformClick()))

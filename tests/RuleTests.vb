@@ -34,6 +34,20 @@ Public Class RuleTests
     End Sub
 
     <Fact>
+    Sub EdgeOfReLiesBetweenWAndOs()
+        Dim e, mu, dmu As Double, p, dp As Integer
+        For Each edge In {10, -10}
+            Dim values As New List(Of Double)
+            For z = 74 To 76
+                XrayAbsCalc.myu_d_myu(z, edge, e, mu, p, dmu, dp)
+                values.AddRange({mu * 10 ^ p, dmu * 10 ^ dp})
+            Next
+            Assert.InRange(values(2), values(4), values(0))
+            Assert.InRange(values(3), values(5), values(1))
+        Next
+    End Sub
+
+    <Fact>
     Sub VictreenSplitsMantissaAndExponent()
         Dim p As Integer, mant As Double
         ' Ar at 10 keV: 4.0845E-21

@@ -3,7 +3,7 @@
 ''' <summary>
 ''' Drives XAFS_Sample2 as a user does. While an action runs, a timer on the test thread answers
 ''' each message box with OK (its text is kept in Messages), gives FileName to an open file
-''' dialog, and closes the About box.
+''' dialog (or cancels it when FileName is Nothing), and closes the About box.
 ''' </summary>
 Friend Module Ui
 
@@ -52,7 +52,7 @@ Friend Module Ui
                     Dim form = CType(Field(d, GetType(CommonDialog), "form"), Form)
                     If form IsNot Nothing AndAlso form.Visible Then
                         CType(Field(d, GetType(FileDialog), "fileNameComboBox"), ComboBox).Text = FileName
-                        CType(Field(d, GetType(FileDialog), "openSaveButton"), Button).PerformClick()
+                        CType(Field(d, GetType(FileDialog), If(FileName Is Nothing, "cancelButton", "openSaveButton")), Button).PerformClick()
                     End If
                 Next
             End If
