@@ -184,11 +184,11 @@ Partial Friend Class XAFS_Sample2
     ''' </summary>
     Private Sub txtMan_0_9_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtMant2.TextChanged, txtMant3.TextChanged, txtMant1.TextChanged, txtMant4.TextChanged, txtMant5.TextChanged, txtMant9.TextChanged, txtMant8.TextChanged, txtMant7.TextChanged, txtMant6.TextChanged, txtMan0_mu.TextChanged
         Dim i As Integer
-        Dim txtMan0_mu As New System.Windows.Forms.TextBox
+        Dim txtMan As New System.Windows.Forms.TextBox
 
         If Me.IsInitializing Then Exit Sub
-        txtMan0_mu = eventSender
-        Select Case txtMan0_mu.Name
+        txtMan = eventSender
+        Select Case txtMan.Name
             Case Me.txtMan0_mu.Name
                 i = 0
             Case Me.txtMant1.Name
@@ -212,14 +212,14 @@ Partial Friend Class XAFS_Sample2
         End Select
         ' The value is stored before the initializing check, so values loaded at start-up still
         ' reach mu().
-        mu(i) = Val(txtMan0_mu.Text)
+        mu(i) = Val(txtMan.Text)
         If (initializing = True) Then
             Exit Sub
         End If
         If mu(i) < 0 Then
-            txtMan0_mu.ForeColor = Color.Red  'Set font color
+            txtMan.ForeColor = Color.Red  'Set font color
         Else
-            txtMan0_mu.ForeColor = Color.Black  'Set font color
+            txtMan.ForeColor = Color.Black  'Set font color
             If i = 0 Then
                 newline0()
             Else
@@ -234,11 +234,11 @@ Partial Friend Class XAFS_Sample2
     ''' </summary>
     Private Sub txtExp_0_9_mu_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtExp3.TextChanged, txtExp2.TextChanged, txtExp1.TextChanged, txtExp4.TextChanged, txtExp5.TextChanged, txtExp9.TextChanged, txtExp8.TextChanged, txtExp7.TextChanged, txtExp6.TextChanged, txtExp0_mu.TextChanged
         Dim i As Integer
-        Dim txtExp0_mu As New System.Windows.Forms.TextBox
+        Dim txtExp As New System.Windows.Forms.TextBox
 
         If Me.IsInitializing Then Exit Sub
-        txtExp0_mu = eventSender
-        Select Case txtExp0_mu.Name
+        txtExp = eventSender
+        Select Case txtExp.Name
             Case Me.txtExp0_mu.Name
                 i = 0
             Case Me.txtExp1.Name
@@ -261,15 +261,15 @@ Partial Friend Class XAFS_Sample2
                 i = 9
         End Select
         ' CInt rounds the typed value to a whole number, for example 2.6 becomes 3.
-        mp(i) = CInt(Val(txtExp0_mu.Text))
+        mp(i) = CInt(Val(txtExp.Text))
         If (initializing = True) Then
             Exit Sub
         End If
         ' This box turns red outside -30 to -17, the range that newline and newline0 accept.
         If mp(i) > -17 Or mp(i) < -30 Then
-            txtExp0_mu.ForeColor = Color.Red  'Set font color
+            txtExp.ForeColor = Color.Red  'Set font color
         Else
-            txtExp0_mu.ForeColor = Color.Black  'Set font color
+            txtExp.ForeColor = Color.Black  'Set font color
             If i = 0 Then
                 newline0()
             Else
