@@ -124,32 +124,29 @@ Partial Class XAFS_Sample2
     ''' example, 7.5 falls in the below-8 band. Besides rtpd, it fills the shared rtdu, rtdx, tmpd,
     ''' tmdu and tmdx values.
     ''' </summary>
-    Private Sub rt_limit(ByVal Energy As Double, ByRef rtpd As Double, ByRef trdu As Double)
+    Private Sub rt_limit(ByVal Energy As Double, ByRef rtpd As Double, ByRef rtdu As Double)
         ' Thickness limit by absorption and by ratio between I0 and I1 (= T1)
-        Dim e As Double
-
-        e = Energy
-        If e < 6.0 Then
+        If Energy < 6.0 Then
             rtpd = 0.067 : rtdu = 0.048 : rtdx = 0.014
             tmpd = 3.0 : tmdu = 4.0 : tmdx = 3.6
             Exit Sub
         End If
-        If e < 7.0 Then
+        If Energy < 7.0 Then
             rtpd = 0.061 : rtdu = 0.044 : rtdx = 0.012
             tmpd = 3.3 : tmdu = 4.6 : tmdx = 4.2
             Exit Sub
         End If
-        If e < 8.0 Then
+        If Energy < 8.0 Then
             rtpd = 0.055 : rtdu = 0.041 : rtdx = 0.0115
             tmpd = 3.7 : tmdu = 4.9 : tmdx = 4.5
             Exit Sub
         End If
-        If e < 12.0 Then
+        If Energy < 12.0 Then
             rtpd = 0.05 : rtdu = 0.039 : rtdx = 0.011
             tmpd = 4.0 : tmdu = 5.2 : tmdx = 4.8
             Exit Sub
         End If
-        If e < 32.0 Then
+        If Energy < 32.0 Then
             rtpd = 0.048 : rtdu = 0.037 : rtdx = 0.01
             tmpd = 4.2 : tmdu = 5.4 : tmdx = 5.0
             Exit Sub
@@ -185,11 +182,9 @@ Partial Class XAFS_Sample2
     ''' lower band. For example, exactly 66 gives Ar 25 Kr 75 for I0.
     ''' </summary>
     Private Sub ICgas(ByVal Energy As Double)
-        Dim i As Double
         ' I0
-        i = Energy
 
-        If i > 66 Then 'above 66 is Kr 100
+        If Energy > 66 Then 'above 66 is Kr 100
             lblI0gas.Text = "   Kr 100   "
             lblI1gas.Text = "   Kr 100   "
             ' The four numbers after the energy follow the He, N2, Ar and Kr percentages shown in
@@ -199,21 +194,21 @@ Partial Class XAFS_Sample2
             lblI1Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 0, 0, 100, 31, "Obvaren"), "##.#")
             Exit Sub
         End If
-        If i > 56 Then '56 to 66 are Ar 25 and Kr 75
+        If Energy > 56 Then '56 to 66 are Ar 25 and Kr 75
             lblI0gas.Text = "Ar 25 Kr 75"
             lblI1gas.Text = "   Kr 100   "
             lblI0Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 0, 25, 75, 17, "Obvaren"), "##.#")
             lblI1Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 0, 0, 100, 31, "Obvaren"), "##.#")
             Exit Sub
         End If
-        If i > 46 Then '46 to 56 are Ar 50 and Kr 50
+        If Energy > 46 Then '46 to 56 are Ar 50 and Kr 50
             lblI0gas.Text = "Ar 50 Kr 50"
             lblI1gas.Text = "   Kr 100   "
             lblI0Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 0, 50, 50, 17, "Obvaren"), "##.#")
             lblI1Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 0, 0, 100, 31, "Obvaren"), "##.#")
             Exit Sub
         End If
-        If i > 34 Then '34 to 46 are Ar 75 and Kr 25
+        If Energy > 34 Then '34 to 46 are Ar 75 and Kr 25
             lblI0gas.Text = "Ar 75 Kr 25"
             lblI1gas.Text = "   Kr 100   "
             lblI0Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 0, 75, 25, 17, "Obvaren"), "##.#")
@@ -221,105 +216,105 @@ Partial Class XAFS_Sample2
             Exit Sub
         End If
         ' In this band and all lower bands, I1 no longer uses pure Kr.
-        If i > 32.5 Then '32.5 to 34 are Ar 75 and Kr 25, and Ar 30 and Kr 70
+        If Energy > 32.5 Then '32.5 to 34 are Ar 75 and Kr 25, and Ar 30 and Kr 70
             lblI0gas.Text = "Ar 75 Kr 25"
             lblI1gas.Text = "Ar 30 Kr 70"
             lblI0Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 0, 75, 25, 17, "Obvaren"), "##.#")
             lblI1Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 0, 30, 70, 31, "Obvaren"), "##.#")
             Exit Sub
         End If
-        If i > 30 Then '30 to 32.5 is Ar 100 and Ar 30 and Kr 70
+        If Energy > 30 Then '30 to 32.5 is Ar 100 and Ar 30 and Kr 70
             lblI0gas.Text = "   Ar 100   "
             lblI1gas.Text = "Ar 30 Kr 70"
             lblI0Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 0, 100, 0, 17, "Obvaren"), "##.#")
             lblI1Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 0, 30, 70, 31, "Obvaren"), "##.#")
             Exit Sub
         End If
-        If i > 26 Then '26 to 30 is Ar 100 and Ar 50 and Kr 50
+        If Energy > 26 Then '26 to 30 is Ar 100 and Ar 50 and Kr 50
             lblI0gas.Text = "   Ar 100   "
             lblI1gas.Text = "Ar 50 Kr 50"
             lblI0Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 0, 100, 0, 17, "Obvaren"), "##.#")
             lblI1Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 0, 50, 50, 31, "Obvaren"), "##.#")
             Exit Sub
         End If
-        If i > 22.5 Then '22.5 to 26 is Ar 100 and Ar 70 and Kr 30
+        If Energy > 22.5 Then '22.5 to 26 is Ar 100 and Ar 70 and Kr 30
             lblI0gas.Text = "   Ar 100   "
             lblI1gas.Text = "Ar 70 Kr 30"
             lblI0Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 0, 100, 0, 17, "Obvaren"), "##.#")
             lblI1Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 0, 70, 30, 31, "Obvaren"), "##.#")
             Exit Sub
         End If
-        If i > 20.5 Then '20.5 to 22.5 is Ar 100 and Ar 80 and Kr 20
+        If Energy > 20.5 Then '20.5 to 22.5 is Ar 100 and Ar 80 and Kr 20
             lblI0gas.Text = "   Ar 100   "
             lblI1gas.Text = "Ar 80 Kr 20"
             lblI0Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 0, 100, 0, 17, "Obvaren"), "##.#")
             lblI1Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 0, 80, 20, 31, "Obvaren"), "##.#")
             Exit Sub
         End If
-        If i > 19.5 Then '19.5 to 20.5 is N2 and Ar 50 and Ar 80 and Kr 20
+        If Energy > 19.5 Then '19.5 to 20.5 is N2 and Ar 50 and Ar 80 and Kr 20
             lblI0gas.Text = "N2 50 Ar 50"
             lblI1gas.Text = "Ar 80 Kr 20"
             lblI0Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 50, 50, 0, 17, "Obvaren"), "##.#")
             lblI1Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 0, 80, 20, 31, "Obvaren"), "##.#")
             Exit Sub
         End If
-        If i > 15.5 Then '15.5 to 19.5 is N2 and Ar 50 and Ar 100
+        If Energy > 15.5 Then '15.5 to 19.5 is N2 and Ar 50 and Ar 100
             lblI0gas.Text = "N2 50 Ar 50"
             lblI1gas.Text = "  Ar 100  "
             lblI0Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 50, 50, 0, 17, "Obvaren"), "##.#")
             lblI1Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 0, 100, 0, 31, "Obvaren"), "##.#")
             Exit Sub
         End If
-        If i > 12.4 Then '12.4 to 15.5 is N2 and Ar 25 and Ar 100
+        If Energy > 12.4 Then '12.4 to 15.5 is N2 and Ar 25 and Ar 100
             lblI0gas.Text = "N2 75 Ar 25"
             lblI1gas.Text = "   Ar 100 "
             lblI0Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 75, 25, 0, 17, "Obvaren"), "##.#")
             lblI1Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 0, 100, 0, 31, "Obvaren"), "##.#")
             Exit Sub
         End If
-        If i > 11.4 Then '11.4 to 12.4 is N2 and Ar 25, N2 and Ar 70
+        If Energy > 11.4 Then '11.4 to 12.4 is N2 and Ar 25, N2 and Ar 70
             lblI0gas.Text = "N2 75 Ar 25"
             lblI1gas.Text = "N2 30 Ar 70"
             lblI0Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 75, 25, 0, 17, "Obvaren"), "##.#")
             lblI1Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 30, 70, 0, 31, "Obvaren"), "##.#")
             Exit Sub
         End If
-        If i > 10.4 Then '10.4 to 11.4 is N2 100 and N2 50 and Ar 50
+        If Energy > 10.4 Then '10.4 to 11.4 is N2 100 and N2 50 and Ar 50
             lblI0gas.Text = "  N2 100  "
             lblI1gas.Text = "N2 50 Ar 50"
             lblI0Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 100, 0, 0, 17, "Obvaren"), "##.#")
             lblI1Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 50, 50, 0, 31, "Obvaren"), "##.#")
             Exit Sub
         End If
-        If i > 8.5 Then '8.5 to 10.4 is N2 100 and N2 70 and Ar 30
+        If Energy > 8.5 Then '8.5 to 10.4 is N2 100 and N2 70 and Ar 30
             lblI0gas.Text = "  N2 100  "
             lblI1gas.Text = "N2 70 Ar 30"
             lblI0Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 100, 0, 0, 17, "Obvaren"), "##.#")
             lblI1Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 70, 30, 0, 31, "Obvaren"), "##.#")
             Exit Sub
         End If
-        If i > 7.75 Then '7.75 (P-K edge) to 8.5 is N2 100 and N2 80 and Ar 20
+        If Energy > 7.75 Then '7.75 (P-K edge) to 8.5 is N2 100 and N2 80 and Ar 20
             lblI0gas.Text = "  N2 100  "
             lblI1gas.Text = "N2 80 Ar 20"
             lblI0Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 100, 0, 0, 17, "Obvaren"), "##.#")
             lblI1Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 80, 20, 0, 31, "Obvaren"), "##.#")
             Exit Sub
         End If
-        If i > 6.5 Then '6.5 (Ca) to 7.75 is N2 100 and N2 85 and Ar 15
+        If Energy > 6.5 Then '6.5 (Ca) to 7.75 is N2 100 and N2 85 and Ar 15
             lblI0gas.Text = "  N2 100  "
             lblI1gas.Text = "N2 85 Ar 15"
             lblI0Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 100, 0, 0, 17, "Obvaren"), "##.#")
             lblI1Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 85, 15, 0, 31, "Obvaren"), "##.#")
             Exit Sub
         End If
-        If i > 5.6 Then '5.6 to 6.5 is He 50 and N2 50, and N2 100
+        If Energy > 5.6 Then '5.6 to 6.5 is He 50 and N2 50, and N2 100
             lblI0gas.Text = "He 50 N2 50"
             lblI1gas.Text = "  N2 100  "
             lblI0Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 50, 50, 0, 0, 17, "Obvaren"), "##.#")
             lblI1Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 0, 100, 0, 0, 31, "Obvaren"), "##.#")
             Exit Sub
         End If
-        If i > 4.5 Then '4.5 to 5.6 is He 70 and N2 30 and N2 100
+        If Energy > 4.5 Then '4.5 to 5.6 is He 70 and N2 30 and N2 100
             lblI0gas.Text = "He 70 N2 30"
             lblI1gas.Text = "  N2 100  "
             lblI0Abs.Text = Format(XrayAbsCalc.XrayAbsByIC(Energy, 70, 30, 0, 0, 17, "Obvaren"), "##.#")
