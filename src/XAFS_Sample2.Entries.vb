@@ -656,7 +656,7 @@ Partial Friend Class XAFS_Sample2
         ' This is the percent of X-rays absorbed, 100·(1 − e^−mut). For example, mutFilm 0.1 gives
         ' 9.516, which is shown as "9.51".
         percent = 100 * (1 - 1 / Math.Exp(mutFilm))
-        lblDMutFilm.Text = VB.Left(Trim(CStr(CDbl(Str(Int(percent * 1000 + 0.5))) / 1000)), 4)
+        lblDMutFilm.Text = VB.Left(Trim(CStr(Int(percent * 1000 + 0.5) / 1000)), 4)
     End Sub
 
     ''' <summary>

@@ -2054,16 +2054,16 @@ Module XrayAbsCalc
     ''' returns 0, and XrayAbsByIC then reports 0 absorption.
     ''' </summary>
     Private Function LinearAbsCoef(ByVal E As Double, ByVal KindOfGas As String, ByVal table As String) As Double
-        Dim LinearAbsCoef_tweak, myu As Double
+        Dim myu As Double
         'myu:[cm^-1]
         If table = "Obvaren" Then
-            LinearAbsCoef_tweak = LinearAbsCoef_Obvaren(E, KindOfGas)
+            myu = LinearAbsCoef_Obvaren(E, KindOfGas)
         ElseIf table = "IPC" Then
-            LinearAbsCoef_tweak = LinearAbsCoef_IPC(E, KindOfGas)
+            myu = LinearAbsCoef_IPC(E, KindOfGas)
         ElseIf table = "I0gas2_xls" Then
-            LinearAbsCoef_tweak = LinearAbsCoef_I0gas2_xls(E, KindOfGas)
+            myu = LinearAbsCoef_I0gas2_xls(E, KindOfGas)
         End If
-        Return LinearAbsCoef_tweak
+        Return myu
     End Function
 
     ''' <summary>
@@ -2153,20 +2153,18 @@ Module XrayAbsCalc
     ''' </summary>
     Private Function LinearAbsCoef_I0gas2_xls(ByVal E As Double, ByVal KindOfGas As String) As Double
         'I0gas2.xlsを参考に算出
-        Dim prmRoh, mu, LinearAbsCoef_tweak As Double
+        Dim mu As Double
         mu = 0
         If KindOfGas = "He" Then
-            prmRoh = LinearAbsCoef_He_I0gas2_xls(E)
+            mu = LinearAbsCoef_He_I0gas2_xls(E)
         ElseIf KindOfGas = "N2" Then
-            prmRoh = LinearAbsCoef_N2_I0gas2_xls(E)
+            mu = LinearAbsCoef_N2_I0gas2_xls(E)
         ElseIf KindOfGas = "Ar" Then
-            prmRoh = LinearAbsCoef_Ar_I0gas2_xls(E)
+            mu = LinearAbsCoef_Ar_I0gas2_xls(E)
         ElseIf KindOfGas = "Kr" Then
-            prmRoh = LinearAbsCoef_Kr_I0gas2_xls(E)
+            mu = LinearAbsCoef_Kr_I0gas2_xls(E)
         End If
-        mu = prmRoh
-        LinearAbsCoef_tweak = mu
-        Return LinearAbsCoef_tweak
+        Return mu
     End Function
 
     ''' <summary>
