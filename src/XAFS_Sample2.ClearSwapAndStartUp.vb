@@ -272,7 +272,7 @@ Partial Friend Class XAFS_Sample2
             ' In_active seeds every a(k) with 1e-9, so a row whose value was never set always
             ' fails this test against 40.
             If a(1) < 40 Then
-                MsgBox("too light element", 48)
+                MsgBox("too light element", MsgBoxStyle.Exclamation)
                 Call cmdChangeTarget_Click(cmdChangeTarget, New EventArgs())
             Else
                 Dim tempElmt, tempCntnt As String
@@ -286,7 +286,7 @@ Partial Friend Class XAFS_Sample2
 
         ElseIf chkSwapElmt2.CheckState = CheckState.Checked Then
             If a(2) < 40 Then
-                MsgBox("too light element", 48)
+                MsgBox("too light element", MsgBoxStyle.Exclamation)
                 Call cmdChangeTarget_Click(cmdChangeTarget, New EventArgs())
             Else
                 Dim tempElmt, tempCntnt As String
@@ -299,7 +299,7 @@ Partial Friend Class XAFS_Sample2
             End If
         ElseIf chkSwapElmt3.CheckState = CheckState.Checked Then
             If a(3) < 40 Then
-                MsgBox("too light element", 48)
+                MsgBox("too light element", MsgBoxStyle.Exclamation)
                 Call cmdChangeTarget_Click(cmdChangeTarget, New EventArgs())
             Else
                 Dim tempElmt, tempCntnt As String
@@ -312,7 +312,7 @@ Partial Friend Class XAFS_Sample2
             End If
         ElseIf chkSwapElmt4.CheckState = CheckState.Checked Then
             If a(4) < 40 Then
-                MsgBox("too light element", 48)
+                MsgBox("too light element", MsgBoxStyle.Exclamation)
                 Call cmdChangeTarget_Click(cmdChangeTarget, New EventArgs())
             Else
                 Dim tempElmt, tempCntnt As String
@@ -326,7 +326,7 @@ Partial Friend Class XAFS_Sample2
 
         ElseIf chkSwapElmt5.CheckState = CheckState.Checked Then
             If a(5) < 40 Then
-                MsgBox("too light element", 48)
+                MsgBox("too light element", MsgBoxStyle.Exclamation)
                 Call cmdChangeTarget_Click(cmdChangeTarget, New EventArgs())
             Else
                 Dim tempElmt, tempCntnt As String
@@ -339,7 +339,7 @@ Partial Friend Class XAFS_Sample2
             End If
         ElseIf chkSwapElmt6.CheckState = CheckState.Checked Then
             If a(6) < 40 Then
-                MsgBox("too light element", 48)
+                MsgBox("too light element", MsgBoxStyle.Exclamation)
                 Call cmdChangeTarget_Click(cmdChangeTarget, New EventArgs())
             Else
                 Dim tempElmt, tempCntnt As String
@@ -352,7 +352,7 @@ Partial Friend Class XAFS_Sample2
             End If
         ElseIf chkSwapElmt7.CheckState = CheckState.Checked Then
             If a(7) < 40 Then
-                MsgBox("too light element", 48)
+                MsgBox("too light element", MsgBoxStyle.Exclamation)
                 Call cmdChangeTarget_Click(cmdChangeTarget, New EventArgs())
             Else
                 Dim tempElmt, tempCntnt As String
@@ -365,7 +365,7 @@ Partial Friend Class XAFS_Sample2
             End If
         ElseIf chkSwapElmt8.CheckState = CheckState.Checked Then
             If a(8) < 40 Then
-                MsgBox("too light element", 48)
+                MsgBox("too light element", MsgBoxStyle.Exclamation)
                 Call cmdChangeTarget_Click(cmdChangeTarget, New EventArgs())
             Else
                 Dim tempElmt, tempCntnt As String
@@ -378,7 +378,7 @@ Partial Friend Class XAFS_Sample2
             End If
         ElseIf chkSwapElmt9.CheckState = CheckState.Checked Then
             If a(9) < 40 Then
-                MsgBox("too light element", 48)
+                MsgBox("too light element", MsgBoxStyle.Exclamation)
                 Call cmdChangeTarget_Click(cmdChangeTarget, New EventArgs())
             Else
                 Dim tempElmt, tempCntnt As String
@@ -390,7 +390,7 @@ Partial Friend Class XAFS_Sample2
                 txtContent0.Text = tempCntnt
             End If
         Else
-            MsgBox("No exchanging target and matrix", 48)
+            MsgBox("No exchanging target and matrix", MsgBoxStyle.Exclamation)
         End If
 
         ' Rcln and the reset of the swap controls run on every path, including a rejected row or
@@ -420,7 +420,7 @@ Partial Friend Class XAFS_Sample2
         ' and 10 * -10 = -100 is rejected. Every clear resets both to 10.
         TgtMtx_sw = I_aw_t * I_aw_m
         If TgtMtx_sw < 0 Then
-            MsgBox("all elements must be atomic or weight content", 48)
+            MsgBox("all elements must be atomic or weight content", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
         ' With no matrix rows there is nothing to swap, so no box is shown.
@@ -728,7 +728,7 @@ Partial Friend Class XAFS_Sample2
         cmdSwap.Visible = False
         txtFilmthickness.Visible = False
 
-        chkIncludeBNabsForEstimation.CheckState = 0
+        chkIncludeBNabsForEstimation.CheckState = CheckState.Unchecked
         ' Assigning unchanged text raises no TextChanged, so the handler is called directly.
         ' Whatever it derives from the "10.0" diameter is then in place before SS is read below.
         Call txtPelletDiameter_TextChanged(txtPelletDiameter, New EventArgs())
