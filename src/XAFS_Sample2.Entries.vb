@@ -22,7 +22,7 @@ Partial Friend Class XAFS_Sample2
         Dim txtAtmCntLbl As New System.Windows.Forms.Label
         Dim txtx10Lbl As New System.Windows.Forms.Label
         Dim txtcmLbl As New System.Windows.Forms.Label
-        Dim enext, oldname As String
+        Dim enext, newname As String
         Dim am2 As Double
         ' Both start-up flags are checked, because any one of them set means the form's boxes are
         ' still being filled.
@@ -124,9 +124,9 @@ Partial Friend Class XAFS_Sample2
         ' The content is saved before the lookup so it can be written back. Writing it back fires
         ' the content handler again with the new atomic mass.
         enext = txtcontChanged.Text     'save content for given element
-        oldname = Trim(txtSource.Text)
+        newname = Trim(txtSource.Text)
 
-        If oldname <> "" Then
+        If newname <> "" Then
             ' nc must equal this row before the content is rewritten. Otherwise the content
             ' handler skips newline for this row.
             nc = intChanged
@@ -141,7 +141,7 @@ Partial Friend Class XAFS_Sample2
 
             Rcln()
 
-            XrayAbsCalc.name_Z(oldname, i, am)
+            XrayAbsCalc.name_Z(newname, i, am)
 
             ' An i below 1 from name_Z is treated as an unknown element name.
             If i < 1 Then       'wrong name of element

@@ -9,17 +9,17 @@ Partial Friend Class XAFS_Sample2
     Private Sub txtElement0_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtElement0.TextChanged
         Dim i, mp_max, dp_mu As Integer
         Dim am, en, mu_max, d_mu As Double
-        Dim oldname As String
+        Dim newname As String
         If Me.IsInitializing Then Exit Sub
         If (initializing = True) Then
             Exit Sub
         End If
 
-        oldname = Trim(txtElement0.Text)
+        newname = Trim(txtElement0.Text)
         Rcln()
-        If oldname <> "" Then
+        If newname <> "" Then
             chkIncludeBNabsForEstimation.CheckState = System.Windows.Forms.CheckState.Checked
-            XrayAbsCalc.name_Z(oldname, i, am)
+            XrayAbsCalc.name_Z(newname, i, am)
             intAN_target = i
             a(0) = am
             If i < 1 Then       'wrong name of element
