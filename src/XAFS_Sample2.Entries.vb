@@ -311,9 +311,9 @@ Partial Friend Class XAFS_Sample2
     Private Sub txtPelletDiameter_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPelletDiameter.TextChanged
         If pfc > 0 Then
             dia = Val(txtPelletDiameter.Text) / 10
-            ' 0.785... is π/4, so SS = π·d²/4. For example, typing 13 gives dia 1.3 and SS ≈
-            ' 1.327. SS below 0.1 means a typed value under about 3.57.
-            SS = 0.7853981633974483 * dia * dia
+            ' SS = π·d²/4. For example, typing 13 gives dia 1.3 and SS ≈ 1.327. SS below 0.1
+            ' means a typed value under about 3.57.
+            SS = Math.PI / 4 * dia * dia
             If SS < 0.1 Then
                 txtPelletDiameter.ForeColor = Color.Red  'Set font color
                 Exit Sub
